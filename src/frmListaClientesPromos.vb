@@ -311,7 +311,7 @@ Public Class frmListaClientesPromos
                                                          local_Dimensiones)
 
         If FormSeleccion.ShowDialog = Windows.Forms.DialogResult.OK Then
-            _NuevoMSJ = FormSeleccion.PlantillaSeleccionada
+            _NuevoMSJ = FormSeleccion.textoSeleccionado
             txtMensaje.Text = _NuevoMSJ
             Me.frMensaje.Visible = True
 
@@ -436,10 +436,10 @@ Public Class frmListaClientesPromos
     End Sub
 
     Private Sub cmd_Ayuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Ayuda.Click
-        ' The help file path is the startup folder plus HDirectorio, the lower-cased help name
-        ' with HExtension removed, and HFExtension; it opens only if that file exists.
-        If System.IO.File.Exists(Application.StartupPath & HDirectorio & LCase(Replace(_cDescAyuda, HExtension, "")) & HFExtension) = True Then
-            Process.Start(Application.StartupPath & HDirectorio & LCase(Replace(_cDescAyuda, HExtension, "")) & HFExtension)
+        ' The help file path is the startup folder plus DirAyuda, the lower-cased help name
+        ' with PuntoPDF removed, and txtAyuda; it opens only if that file exists.
+        If System.IO.File.Exists(Application.StartupPath & mVar.DirAyuda & LCase(Replace(_cDescAyuda, mVar.PuntoPDF, "")) & mVar.txtAyuda) = True Then
+            Process.Start(Application.StartupPath & mVar.DirAyuda & LCase(Replace(_cDescAyuda, mVar.PuntoPDF, "")) & mVar.txtAyuda)
         End If
     End Sub
 

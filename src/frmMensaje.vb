@@ -469,7 +469,7 @@ Public Class frmMensaje
         Dim plantilla As New frmSeleccionPlantilla(_cn, _servidor, _basedatos, _idioma, _tamaño, Me.Location, Me.Size)
         ' obtiene el valos
         If plantilla.ShowDialog = Windows.Forms.DialogResult.OK Then
-            txtMensaje.Text = plantilla.msg
+            txtMensaje.Text = plantilla.textoSeleccionado
         End If
 
     End Sub

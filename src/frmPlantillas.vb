@@ -191,7 +191,7 @@ Public Class frmPlantillas
         '
         con = New ConexionBD(_conexion)
 
-        CargadoGridSQL(_conexion, gridPlantillas)
+        CargarPlantillas(_conexion, gridPlantillas)
         '
         ' Recojo las plantillas existentes
         '
@@ -314,7 +314,7 @@ Public Class frmPlantillas
         ' Limpiar formulario y recolocarle
         '
         LimpiarFormulario()
-        CargadoGridSQL(_conexion, gridPlantillas)
+        CargarPlantillas(_conexion, gridPlantillas)
         MostrarFormBotones()
         '
         ' Si se desea el textoPredefinido puede Cargarlo y salir y sino sigue igual

@@ -358,7 +358,7 @@ Public Class frmPrincipal
     Private Sub btnCorreosEnviados_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCorreosEnviados.Click, lblCorreosEnviados.Click
         Dim frm As New frmFechas(conexion, _Disco, _Proc, _tam, Idioma_Traduccion)
         If frm.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            Dim frmEst As New frmEstadisticas(conexion, _Disco, _Proc, _tam, Idioma_Traduccion, frm.FechaDesde, frm.FechaHasta)
+            Dim frmEst As New frmEstadisticas(conexion, _Disco, _Proc, _tam, Idioma_Traduccion, frm.Desde, frm.Hasta)
             frmEst.Show()
         End If
     End Sub

@@ -40,8 +40,8 @@ Public Class frmSeleccionPlantilla
         tam.CambiarTamaño(Me, Me.Width, Me.Height, tamaño.Width, tamaño.Height, True)
         Me.Top = posicion.Y
         Me.Left = posicion.X
-        ColorLetra = _colorear.Obtenercolorletra
-        ColorBorde = cmd_Salir.FlatAppearance.BorderColor
+        CodigoColorLetra = _colorear.Obtenercolorletra
+        CodigoColorBorde = cmd_Salir.FlatAppearance.BorderColor
     End Sub
 
     Private Sub frmPrincipal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -78,7 +78,7 @@ Public Class frmSeleccionPlantilla
         ' If the editor is cancelled, this dialog stays open and textoSeleccionado keeps its
         ' value.
         If SP.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            textoSeleccionado = SP.textoSeleccionado
+            textoSeleccionado = SP.PlantillaSeleccionada
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
         End If
