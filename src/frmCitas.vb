@@ -20,7 +20,7 @@ Public Class frmCitas
     ''' <summary>
     ''' Format pattern that CargarGrid applies to dtFecha.Value when it builds its WHERE clause.
     ''' </summary>
-    Private formatoFecha As String = "HH:mm"
+    Private formatoFecha As String = "\#MM\/dd\/yyyy\#"
     Private JuegoIdiomas As Boolean = False
 
     Private cadenaNombreFichero As String
@@ -250,7 +250,7 @@ Public Class frmCitas
     ''' Only the first row of datosnegocio is read; null columns become empty strings.
     ''' </summary>
     Sub recogerValores()
-        Dim DrLeer As DataTableReader = conBD.ConsultaBD_DataTableReader("SELECT Negocio, Emailcomprobar, Mensajecomprobar, AsuntoEmail  from datosnegocio;")
+        Dim DrLeer As DataTableReader = conBD.ConsultaBD_DataTableReader("SELECT Negocio, Emailcomprobar, Mensajecomprobar, AsuntoEmail, telefono, tituloemail  from datosnegocio;")
 
         If DrLeer.Read Then
 
@@ -273,12 +273,12 @@ Public Class frmCitas
     End Sub
 
     Sub CargarValoresEnvio()
-        Dim DrLeer As DataTableReader = conBD.ConsultaBD_DataTableReader("")
+        Dim DrLeer As DataTableReader = conBD.ConsultaBD_DataTableReader("SELECT estadoenvio, numpedido, prefijopedido FROM parametros")
 
         If DrLeer.Read Then
-            lEstado = IIf(IsDBNull(DrLeer("")), 0, DrLeer(""))
-            cNumPedido = IIf(IsDBNull(DrLeer("")), "", DrLeer(""))
-            pNumPedido = IIf(IsDBNull(DrLeer("")), "", DrLeer(""))
+            lEstado = IIf(IsDBNull(DrLeer("estadoenvio")), 0, DrLeer("estadoenvio"))
+            cNumPedido = IIf(IsDBNull(DrLeer("numpedido")), "", DrLeer("numpedido"))
+            pNumPedido = IIf(IsDBNull(DrLeer("prefijopedido")), "", DrLeer("prefijopedido"))
         End If
 
         recogerValores()
@@ -355,7 +355,7 @@ Public Class frmCitas
             motivo = motivo & drTroceo("cliente") & ","
         End While
 
-        If motivo.Length > 0 Then motivo = Mid(motivo, 1, motivo.Length - 2)
+        If motivo.Length > 0 Then motivo = Mid(motivo, 1, motivo.Length - 1)
 
         Return motivo
 

@@ -59,7 +59,7 @@ Public Class frmPrincipal
     ''' <summary>
     ''' Format pattern applied to the two dates built into the voucher query.
     ''' </summary>
-    Dim _FormatoHora As String = ""
+    Dim _FormatoHora As String = "\#MM\/dd\/yyyy\#"
 #End Region
 #Region "Constructores"
     ''' <summary>
@@ -258,7 +258,7 @@ Public Class frmPrincipal
     ''' </summary>
     Public Sub CargarDatos()
         Dim dr As DataTableReader
-        Dim sql As String = ""
+        Dim sql As String = "SELECT * FROM Servicios"
         dr = ConexionBBDD.ConsultaBD_DataTableReader(sql)
         If dr.Read Then EstadoBtnMostrar = True
         dr.Close()
@@ -396,9 +396,9 @@ Public Class frmPrincipal
     ''' </summary>
     Private Sub cmdDeudas_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdDeudas.Click, lblDeudas.Click
         Dim ds As New DataSet
-        Dim sql As String = ""
+        Dim sql As String = "SELECT * FROM lista_telefonos WHERE deuda > 0 ORDER BY codigo"
         Dim da As New OleDbDataAdapter(sql, conexion)
-        da.Fill(ds, "")
+        da.Fill(ds, "tb")
         Dim frm As New frmListaClientesPromos(conexion, _Disco, _Proc, _tam, Idioma_Traduccion, lblDeudas.Text, ds, lblDeudas.Text, False)
         frm.ShowDialog()
     End Sub
@@ -406,9 +406,9 @@ Public Class frmPrincipal
         Dim ds As New DataSet
         ' Embeds now and now plus 30 days, both formatted with _FormatoHora; run on 1 March, the
         ' window ends on 31 March.
-        Dim sql As String = "" & Format(DateTime.Now, _FormatoHora) & "" & Format(DateTime.Now.AddDays(30), _FormatoHora) & ""
+        Dim sql As String = "SELECT * FROM lista_telefonos WHERE caducidadbono BETWEEN " & Format(DateTime.Now, _FormatoHora) & " AND " & Format(DateTime.Now.AddDays(30), _FormatoHora) & " ORDER BY codigo"
         Dim da As New OleDbDataAdapter(sql, conexion)
-        da.Fill(ds, "")
+        da.Fill(ds, "tb")
         Dim frm As New frmListaClientesPromos(conexion, _Disco, _Proc, _tam, Idioma_Traduccion, lblCadBonos.Text, ds, lblCadBonos.Text, False)
         frm.ShowDialog()
     End Sub
@@ -422,9 +422,9 @@ Public Class frmPrincipal
     ''' starting a new copy.
     ''' </summary>
     Private Sub cmdAsistenteIA_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdAsistenteIA.Click
-        Dim ruta As String = Application.StartupPath & ""
+        Dim ruta As String = System.IO.Path.Combine(Application.StartupPath, "AsistenteIA.exe")
         If System.IO.File.Exists(ruta) Then
-            Dim nombreProceso As String = ""
+            Dim nombreProceso As String = "AsistenteIA"
             Dim procesos() As Process = Process.GetProcessesByName(nombreProceso)
             Dim argumentos As String
             Dim proceso As Process
