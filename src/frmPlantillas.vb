@@ -313,6 +313,7 @@ Public Class frmPlantillas
         '
         ' Limpiar formulario y recolocarle
         '
+        PlantillaSeleccionada = txtTexto.Text
         LimpiarFormulario()
         CargarPlantillas(_conexion, gridPlantillas)
         MostrarFormBotones()
@@ -323,7 +324,6 @@ Public Class frmPlantillas
             '
             ' Se devuelve el texto
             '
-            PlantillaSeleccionada = txtTexto.Text
             Me.DialogResult = DialogResult.OK
             _Instance = Nothing
             Me.Close()

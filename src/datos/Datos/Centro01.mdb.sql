@@ -43,6 +43,8 @@ INSERT INTO citastelefono VALUES (2, date('now', 'localtime') || ' 00:00:00', '1
     '611223344', NULL, 'Eva', NULL, 'A Enviar', 0, 2);
 INSERT INTO citastelefono VALUES (3, date('now', 'localtime', '+1 day') || ' 00:00:00', '1899-12-30 09:00:00', 'Pedro',
     '622334455', 'Tinte', 'Raúl', NULL, 'A Enviar', 0, 4);
+-- enviarahora holds the picture of the send cell: a blank 1x1 PNG (Mono's grid cannot paint an empty one).
+UPDATE citastelefono SET enviarahora = X'89504E470D0A1A0A0000000D49484452000000010000000108060000001F15C4890000000B49444154789C6360000200000500017A5EAB3F0000000049454E44AE426082';
 
 -- Sent messages, one row per send; fecha is written in the program's short date format.
 CREATE TABLE correos (idcorreo INTEGER, remitente TEXT, destinatario TEXT, asunto TEXT, mensaje TEXT,
