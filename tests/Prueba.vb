@@ -13,6 +13,7 @@ Public MustInherit Class Prueba
 
     <SetUp>
     Public Sub Preparar()
+        Dialogos.Olvidar()
         If Not Environment.GetEnvironmentVariable("PATH").StartsWith(Stubs) Then
             Environment.SetEnvironmentVariable("PATH", Stubs & ":" & Environment.GetEnvironmentVariable("PATH"))
         End If
@@ -86,13 +87,12 @@ Public Class Dialogos
 
     Public Shared Sub Al(Of T As Form)(ByVal accion As Action(Of T))
         Pendientes.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) accion(CType(f, T))))
-        Reloj.Start()
     End Sub
 
     Public Shared Sub Olvidar()
         Pendientes.Clear()
         Avisos.Clear()
-        Reloj.Stop()
+        Reloj.Start()
     End Sub
 
     Private Shared Sub Reloj_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Reloj.Tick

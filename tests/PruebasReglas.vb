@@ -1,0 +1,97 @@
+' The rules and error paths the jobs rest on, reached from the main menu as the jobs are.
+<TestFixture>
+Public Class PruebasReglas
+    Inherits Prueba
+
+    ''' <summary>Sends from Envío puntual with the given prefix, phone and message.</summary>
+    Private Shared Sub Enviar(ByVal principal As frmPrincipal, ByVal prefijo As String, ByVal telefono As String, ByVal mensaje As String)
+        Dialogos.Al(Of frmMensaje)(Sub(f)
+                                       f.txtPrefijo.Text = prefijo
+                                       f.txtTlf.Text = telefono
+                                       f.txtMensaje.Text = mensaje
+                                       f.btnEnviar.PerformClick()
+                                       If f.Visible Then f.Close()
+                                   End Sub)
+        principal.btnEnvioPuntual.PerformClick()
+    End Sub
+
+    <Test>
+    Public Sub EnvioPuntualSinPrefijoTelefonoOMensajeAvisaYNoEnvia()
+        Dim principal As frmPrincipal = Menu()
+        Enviar(principal, "", "600112233", "Hola")
+        Enviar(principal, "0034", "", "Hola")
+        Enviar(principal, "0034", "600112233", "")
+        Assert.AreEqual({"Prefijo incorrecto", "Telefono incorrecto", "Debe introducir el mensaje"}, Dialogos.Avisos)
+        Assert.IsEmpty(LinksRecibidos(0))
+        Assert.AreEqual(2, Valor("SELECT COUNT(*) FROM correos"))
+    End Sub
+
+    <Test>
+    Public Sub UnMensajeLargoSeEnviaEnteroYSeAnotaCortado()
+        Dim texto As New String("x"c, 60)
+        Enviar(Menu(), "0034", "600112233", texto)
+        Assert.AreEqual({"https://api.whatsapp.com/send?phone=0034600112233&text=" & texto}, LinksRecibidos(1))
+        Assert.AreEqual(texto.Substring(0, 49), Valor("SELECT mensaje FROM correos WHERE destinatario = '600112233'"))
+    End Sub
+
+    <Test>
+    Public Sub PlantillasModificaYEliminaLaElegida()
+        Dim principal As frmPrincipal = Menu()
+        principal.btnPlantillas.PerformClick()
+        Dim plantillas As frmPlantillas = Application.OpenForms.OfType(Of frmPlantillas)().Single()
+        Pulsar(plantillas, "gridPlantillas_CellClick", plantillas.gridPlantillas, New DataGridViewCellEventArgs(0, 0))
+        plantillas.txtTexto.Text = "Felicidades, Ana's"
+        plantillas.cmdAceptar.PerformClick()
+        Assert.AreEqual("Felicidades, Ana's", Valor("SELECT texto FROM plantillas WHERE numero = 1"))
+        Assert.AreEqual(2, Valor("SELECT COUNT(*) FROM plantillas"))
+
+        Pulsar(plantillas, "gridPlantillas_CellClick", plantillas.gridPlantillas, New DataGridViewCellEventArgs(0, 1))
+        plantillas.cmdEliminar.PerformClick()
+        plantillas.cmdAceptar.PerformClick()
+        Assert.AreEqual(0, Valor("SELECT COUNT(*) FROM plantillas WHERE numero = 2"))
+        Assert.AreEqual(1, plantillas.gridPlantillas.Rows.Count)
+    End Sub
+
+    <Test>
+    Public Sub PlantillasNoEliminaSinElegirUna()
+        Dim principal As frmPrincipal = Menu()
+        principal.btnPlantillas.PerformClick()
+        Application.OpenForms.OfType(Of frmPlantillas)().Single().cmdEliminar.PerformClick()
+        Assert.AreEqual({"No se ha seleccionado ningún Registro para Eliminar."}, Dialogos.Avisos)
+        Assert.AreEqual(2, Valor("SELECT COUNT(*) FROM plantillas"))
+    End Sub
+
+    <Test>
+    Public Sub LaPlantillaCreadaDesdeLaSeleccionLlegaAlMensaje()
+        Dim principal As frmPrincipal = Menu()
+        Dim mensaje As String = Nothing
+        Dialogos.Al(Of frmMensaje)(Sub(f)
+                                       f.cmdSeleccionPlantilla.PerformClick()
+                                       mensaje = f.txtMensaje.Text
+                                       f.Close()
+                                   End Sub)
+        Dialogos.Al(Of frmSeleccionPlantilla)(Sub(f) f.Button1.PerformClick())
+        Dialogos.Al(Of frmPlantillas)(Sub(f)
+                                          f.cmdNuevo.PerformClick()
+                                          f.txtNombre.Text = "Aviso"
+                                          f.txtTexto.Text = "Cerrado por vacaciones"
+                                          f.cmdAceptar.PerformClick()
+                                      End Sub)
+        principal.btnEnvioPuntual.PerformClick()
+        Assert.AreEqual("Cerrado por vacaciones", mensaje)
+        Assert.AreEqual("Cerrado por vacaciones", Valor("SELECT texto FROM plantillas WHERE nombre = 'Aviso'"))
+    End Sub
+
+    <Test>
+    Public Sub AltaServicioRechazaUnNombreVacio()
+        Dim principal As frmPrincipal = Menu()
+        Dialogos.Al(Of frmAltaServicio)(Sub(f)
+                                            f.txtNombre.Text = ""
+                                            f.bt_aceptar.PerformClick()
+                                            f.Close()
+                                        End Sub)
+        principal.bt_Alta.PerformClick()
+        Assert.AreEqual({"No se puede insertar un servicio vacio"}, Dialogos.Avisos)
+        Assert.AreEqual(1, Valor("SELECT COUNT(*) FROM Servicios"))
+    End Sub
+End Class
