@@ -45,6 +45,30 @@ Public MustInherit Class Prueba
         Return principal
     End Function
 
+    ''' <summary>Sends from Envío puntual with the given phone and message, and prefix when one is given.</summary>
+    Protected Shared Sub Enviar(ByVal principal As frmPrincipal, ByVal telefono As String, ByVal mensaje As String, Optional ByVal prefijo As String = Nothing)
+        Dialogos.Al(Of frmMensaje)(Sub(f)
+                                       If prefijo IsNot Nothing Then f.txtPrefijo.Text = prefijo
+                                       f.txtTlf.Text = telefono
+                                       f.txtMensaje.Text = mensaje
+                                       f.btnEnviar.PerformClick()
+                                       If f.Visible Then f.Close()
+                                   End Sub)
+        principal.btnEnvioPuntual.PerformClick()
+    End Sub
+
+    ''' <summary>Opens Envío puntual, chooses a template there and returns the message it leaves.</summary>
+    Protected Shared Function MensajeElegido(ByVal principal As frmPrincipal) As String
+        Dim mensaje As String = Nothing
+        Dialogos.Al(Of frmMensaje)(Sub(f)
+                                       f.cmdSeleccionPlantilla.PerformClick()
+                                       mensaje = f.txtMensaje.Text
+                                       f.Close()
+                                   End Sub)
+        principal.btnEnvioPuntual.PerformClick()
+        Return mensaje
+    End Function
+
     Protected Shared Function Valor(ByVal sql As String, Optional ByVal fichero As String = "Datos/Centro01.mdb") As Object
         Using conexion As New SqliteConnection("Data Source=" & Path.Combine(Carpeta, fichero))
             conexion.Open()

@@ -3,24 +3,12 @@
 Public Class PruebasReglas
     Inherits Prueba
 
-    ''' <summary>Sends from Envío puntual with the given prefix, phone and message.</summary>
-    Private Shared Sub Enviar(ByVal principal As frmPrincipal, ByVal prefijo As String, ByVal telefono As String, ByVal mensaje As String)
-        Dialogos.Al(Of frmMensaje)(Sub(f)
-                                       f.txtPrefijo.Text = prefijo
-                                       f.txtTlf.Text = telefono
-                                       f.txtMensaje.Text = mensaje
-                                       f.btnEnviar.PerformClick()
-                                       If f.Visible Then f.Close()
-                                   End Sub)
-        principal.btnEnvioPuntual.PerformClick()
-    End Sub
-
     <Test>
     Public Sub EnvioPuntualSinPrefijoTelefonoOMensajeAvisaYNoEnvia()
         Dim principal As frmPrincipal = Menu()
-        Enviar(principal, "", "600112233", "Hola")
-        Enviar(principal, "0034", "", "Hola")
-        Enviar(principal, "0034", "600112233", "")
+        Enviar(principal, "600112233", "Hola", "")
+        Enviar(principal, "", "Hola")
+        Enviar(principal, "600112233", "")
         Assert.AreEqual({"Prefijo incorrecto", "Telefono incorrecto", "Debe introducir el mensaje"}, Dialogos.Avisos)
         Assert.IsEmpty(LinksRecibidos(0))
         Assert.AreEqual(2, Valor("SELECT COUNT(*) FROM correos"))
@@ -29,7 +17,7 @@ Public Class PruebasReglas
     <Test>
     Public Sub UnMensajeLargoSeEnviaEnteroYSeAnotaCortado()
         Dim texto As New String("x"c, 60)
-        Enviar(Menu(), "0034", "600112233", texto)
+        Enviar(Menu(), "600112233", texto)
         Assert.AreEqual({"https://api.whatsapp.com/send?phone=0034600112233&text=" & texto}, LinksRecibidos(1))
         Assert.AreEqual(texto.Substring(0, 49), Valor("SELECT mensaje FROM correos WHERE destinatario = '600112233'"))
     End Sub
@@ -63,13 +51,6 @@ Public Class PruebasReglas
 
     <Test>
     Public Sub LaPlantillaCreadaDesdeLaSeleccionLlegaAlMensaje()
-        Dim principal As frmPrincipal = Menu()
-        Dim mensaje As String = Nothing
-        Dialogos.Al(Of frmMensaje)(Sub(f)
-                                       f.cmdSeleccionPlantilla.PerformClick()
-                                       mensaje = f.txtMensaje.Text
-                                       f.Close()
-                                   End Sub)
         Dialogos.Al(Of frmSeleccionPlantilla)(Sub(f) f.Button1.PerformClick())
         Dialogos.Al(Of frmPlantillas)(Sub(f)
                                           f.cmdNuevo.PerformClick()
@@ -77,8 +58,7 @@ Public Class PruebasReglas
                                           f.txtTexto.Text = "Cerrado por vacaciones"
                                           f.cmdAceptar.PerformClick()
                                       End Sub)
-        principal.btnEnvioPuntual.PerformClick()
-        Assert.AreEqual("Cerrado por vacaciones", mensaje)
+        Assert.AreEqual("Cerrado por vacaciones", MensajeElegido(Menu()))
         Assert.AreEqual("Cerrado por vacaciones", Valor("SELECT texto FROM plantillas WHERE nombre = 'Aviso'"))
     End Sub
 

@@ -14,13 +14,7 @@ Public Class PruebasTrabajos
 
     <Test>
     Public Sub EnvioPuntualAbreElEnlaceYAnotaElCorreo()
-        Dim principal As frmPrincipal = Menu()
-        Dialogos.Al(Of frmMensaje)(Sub(f)
-                                       f.txtTlf.Text = "600 11-22 33"
-                                       f.txtMensaje.Text = "Hola Ana, su cita"
-                                       f.btnEnviar.PerformClick()
-                                   End Sub)
-        principal.btnEnvioPuntual.PerformClick()
+        Enviar(Menu(), "600 11-22 33", "Hola Ana, su cita")
         Assert.AreEqual({"https://api.whatsapp.com/send?phone=0034600112233&text=Hola%20Ana,%20su%20cita"}, LinksRecibidos(1))
         Assert.AreEqual("Hola Ana, su cita", Valor("SELECT mensaje FROM correos WHERE destinatario = '600 11-22 33'"))
         Assert.AreEqual(3, Valor("SELECT COUNT(*) FROM correos"))
@@ -41,27 +35,14 @@ Public Class PruebasTrabajos
 
     <Test>
     Public Sub SeleccionDePlantillaLlenaElMensaje()
-        Dim principal As frmPrincipal = Menu()
-        Dim mensaje As String = Nothing
-        Dialogos.Al(Of frmMensaje)(Sub(f)
-                                       f.cmdSeleccionPlantilla.PerformClick()
-                                       mensaje = f.txtMensaje.Text
-                                       f.Close()
-                                   End Sub)
         Dialogos.Al(Of frmSeleccionPlantilla)(Sub(f) Pulsar(f, "gridPlantillas_CellClick", f.gridPlantillas, New DataGridViewCellEventArgs(1, 1)))
-        principal.btnEnvioPuntual.PerformClick()
-        Assert.AreEqual("Le recordamos que tiene un importe pendiente", mensaje)
+        Assert.AreEqual("Le recordamos que tiene un importe pendiente", MensajeElegido(Menu()))
     End Sub
 
     <Test>
     Public Sub CorreosEnviadosCuentaLosDelPeriodo()
         Dim principal As frmPrincipal = Menu()
-        Dialogos.Al(Of frmMensaje)(Sub(f)
-                                       f.txtTlf.Text = "600112233"
-                                       f.txtMensaje.Text = "Hola"
-                                       f.btnEnviar.PerformClick()
-                                   End Sub)
-        principal.btnEnvioPuntual.PerformClick()
+        Enviar(principal, "600112233", "Hola")
         Dialogos.Al(Of frmFechas)(Sub(f)
                                       f.mcDesde.SetDate(Date.Today.AddDays(-1))
                                       f.cmdAceptar.PerformClick()
