@@ -5,9 +5,6 @@ Module Constantes
     Public Const VACIO As String = ""
     Public Const MENSAJE_ENVIADO As String = "Enviado"
     Public Const TITULO_INFORMACION As String = "Información"
-    ' Spaces in the message are encoded for the link.
-    Public Const SEPARADOR1 As String = " "
-    Public Const SEPARADOR2 As String = "%20"
     Public Const WHATSAPP_API As String = "https://api.whatsapp.com/send?phone="
     Public Const WHATSAPP_API_MENSAJE As String = "&text="
     Public Const RUTA_BD_PRINCIPALV1 As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source="

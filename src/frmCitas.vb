@@ -13,8 +13,8 @@ Imports Utilidades
 
 Public Class frmCitas
     ''' <summary>
-    ''' Set by Instance and reset to Nothing by the exit button, after which Instance builds a new
-    ''' form.
+    ''' Set by Instance and reset to Nothing by the exit button, after which, or once the form is
+    ''' closed, Instance builds a new form.
     ''' </summary>
     Private Shared mInstanceFormA As frmCitas
     ''' <summary>
@@ -88,6 +88,7 @@ Public Class frmCitas
         tam = _tam
         nombreDisco = disco
         nombrefichProc = proc
+        idioma = _idioma
 
         conBD = New ConexionBD(cnn)
 
@@ -95,12 +96,12 @@ Public Class frmCitas
     End Sub
 
     ''' <summary>
-    ''' Returns the existing form, bringing it to the front, or builds one on first use; the caller
-    ''' still has to show it.
+    ''' Returns the existing form, bringing it to the front, or builds one on first use or after a
+    ''' close; the caller still has to show it.
     ''' </summary>
     Public Shared ReadOnly Property Instance(ByVal conexion As OleDbConnection, ByVal disco As String, ByVal proc As String, ByVal _tam As Utilidades.Redimensionar, ByVal _idioma As String) As frmCitas
         Get
-            If mInstanceFormA Is Nothing Then
+            If mInstanceFormA Is Nothing OrElse mInstanceFormA.IsDisposed Then
                 mInstanceFormA = New frmCitas(conexion, disco, proc, _tam, _idioma)
             Else
                 mInstanceFormA.Activate()
@@ -504,9 +505,9 @@ Public Class frmCitas
         For Each dr As DataGridViewRow In gridCitas.Rows
             If dr.Cells("enviar").Value = "A Enviar" And dr.Cells("telefono").Style.BackColor <> Color.LightPink Then
                 clientes = clientes & cNumPedido & dr.Cells("telefono").Value & "þ"
-                num_citas.Add(dr.Cells("codcliente").Value)
+                num_citas.Add(dr.Cells("num_cita").Value)
                 tlfos.Add(dr.Cells("telefono").Value)
-                codCliente.Add(dr.Cells("num_cita").Value)
+                codCliente.Add(dr.Cells("codcliente").Value)
             End If
         Next
 

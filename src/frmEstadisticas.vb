@@ -136,9 +136,10 @@ Public Class frmEstadisticas
 
     Private Sub CargarGrid()
         ' Dates are written month first inside # delimiters, as Access date literals expect, and
-        ' BETWEEN includes both end dates.
+        ' BETWEEN includes both end dates. Fecha is the number yyyymmdd, so 12 January and
+        ' 2 November of a year stay apart and sort in order.
         Dim consultaSQL As String = "SELECT uc_destinatario AS Destinatario, uc_asunto AS Asunto, uc_mensaje AS Mensaje, " _
-            & "DatePart('yyyy',uc_fecha) & DatePart('m',uc_fecha) & DatePart('d',uc_fecha) AS Fecha," _
+            & "DatePart('yyyy',uc_fecha) * 10000 + DatePart('m',uc_fecha) * 100 + DatePart('d',uc_fecha) AS Fecha," _
             & " uc_estado AS Estado FROM " & BD & " WHERE uc_fecha BETWEEN #" & Format(Me.FechaDesde, "MM/dd/yyyy") & "# And #" _
             & Format(Me.FechaHasta, "MM/dd/yyyy") & "#"
 

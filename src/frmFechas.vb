@@ -4,7 +4,7 @@
 ' connection. The other constructor reuses the caller's connection and resizer, scales the form
 ' and translates it. Both colour the form and derive the database name from the connection. Load
 ' seeds the fields and labels from each calendar's SelectionStart, and later DateChanged events
-' overwrite them with SelectionEnd.
+' overwrite Desde with SelectionStart and Hasta with SelectionEnd.
 Public Class frmFechas
     Private MiConexion As OleDb.OleDbConnection
     Private tam As Utilidades.Redimensionar
@@ -132,8 +132,8 @@ Public Class frmFechas
     End Sub
 
     Private Sub mcDesde_DateChanged(sender As Object, e As DateRangeEventArgs) Handles mcDesde.DateChanged
-        ' With a multi-day selection, Desde takes the last selected day, not the first.
-        Desde = mcDesde.SelectionEnd
+        ' With a multi-day selection, Desde takes the first selected day.
+        Desde = mcDesde.SelectionStart
         lblDesde.Text = Desde.ToShortDateString
     End Sub
     Private Sub mcHasta_DateChanged(sender As Object, e As DateRangeEventArgs) Handles mcHasta.DateChanged
@@ -152,5 +152,10 @@ Public Class frmFechas
     End Sub
 
     Public Sub PantallaInicial()
+    End Sub
+
+    Private Sub frmFechas_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ' Only the parameterless constructor opens its own connection, so only that one is closed.
+        If MiConexion_Aux IsNot Nothing Then MiConexion.Close()
     End Sub
 End Class

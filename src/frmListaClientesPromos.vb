@@ -337,8 +337,8 @@ Public Class frmListaClientesPromos
             If filaGrid.Cells("telefono").Style.BackColor = Color.LightPink Then
             Else
                 ' Sends the hidden codigo value and whatever the mensaje cell holds at that
-                ' moment, which is the template only after one has been applied.
-                EnviarMensaje(filaGrid.Cells("codigo").Value, filaGrid.Cells("mensaje").Value)
+                ' moment, which is the template only after one has been applied; a null cell sends "".
+                EnviarMensaje(filaGrid.Cells("codigo").Value, IIf(IsDBNull(filaGrid.Cells("mensaje").Value), "", filaGrid.Cells("mensaje").Value))
             End If
         End If
     End Sub
@@ -461,12 +461,12 @@ Public Class frmListaClientesPromos
                 adp.SelectCommand.Parameters.AddWithValue("@dia", Me.dpCumpleaños.Value.Day)
                 adp.Fill(ds, "tb")
                 ' _ds is replaced only after a successful Fill; on any exception the previous list
-                ' and grid stay as they were.
+                ' and grid stay as they were and the error is shown.
                 _ds = ds
                 PonerNombresEnGrid()
 
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try
         End If
     End Sub

@@ -530,8 +530,8 @@ Partial Class frmMensaje
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(141, 60)
         Me.Button9.TabIndex = 276
-        Me.Button9.Tag = "8"
-        Me.Button9.Text = "8"
+        Me.Button9.Tag = "Bk"
+        Me.Button9.Text = "Bk"
         Me.Button9.UseVisualStyleBackColor = True
         '
         'Button15

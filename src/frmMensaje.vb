@@ -85,6 +85,7 @@ Public Class frmMensaje
 
         ' Agregue cualquier inicialización después de la llamada a InitializeComponent().
         _cn = conexion
+        Me._idioma = _idioma
         _tamaño = _tam
         _servidor = disco
         _basedatos = proc
@@ -249,7 +250,7 @@ Public Class frmMensaje
         orden &= "'" & TextoSQL(mensaje) & "',"
         orden &= "'" & DateTime.Now.ToShortDateString & "',"
         orden &= "'" & DateTime.Now.ToShortTimeString & "',"
-        orden &= "'" & 202 & "',"
+        orden &= "'" & estado & "',"
         orden &= "'" & cliente & "',"
         orden &= "'" & TextoSQL(tipo) & "',"
         orden &= "'" & 2 & "')"
@@ -332,8 +333,8 @@ Public Class frmMensaje
 
         Dim sNumeroTelefono As String = prefijo & telefono
         sNumeroTelefono = Regex.Replace(sNumeroTelefono, "[^\d]+", String.Empty)
-        ' The message only has SEPARADOR1 swapped for SEPARADOR2 before it goes into the link.
-        mensaje = mensaje.Replace(Constantes.SEPARADOR1, Constantes.SEPARADOR2)
+        ' The message is percent-encoded so that spaces, &, #, % and line breaks reach the link whole.
+        mensaje = Uri.EscapeDataString(mensaje)
 
         System.Diagnostics.Process.Start(Constantes.WHATSAPP_API & sNumeroTelefono & Constantes.WHATSAPP_API_MENSAJE & mensaje)
         Me.Close()
@@ -360,8 +361,8 @@ Public Class frmMensaje
 
     ''' <summary>
     ''' A full selection, including an empty box, is cleared first, and the caret moves to the end
-    ''' so keys always append. A one-character Tag is the character typed. Tag "Enter" adds a space,
-    ''' and any other longer Tag runs the send routine.
+    ''' so keys always append. A one-character Tag is the character typed. Tag "Bk" deletes the last
+    ''' character, Tag "Enter" adds a space, and any other longer Tag runs the send routine.
     ''' </summary>
     Public Sub EscribirTeclado(tecla As Object)
         Dim codigo As Integer
@@ -372,11 +373,12 @@ Public Class frmMensaje
             txt.SelectionStart = txt.Text.Length
             Dim boton As Button = CType(tecla, Button)
             If boton.Tag.Length > 1 Then
-                If boton.Tag = "8" Then
+                If boton.Tag = "Bk" Then
                     codigo = 8
                 ElseIf boton.Tag = "Enter" Then
                     codigo = 32
                 Else
+                    codigo = 13
                     btnEnviar_Click(btnEnviar, Nothing)
                 End If
             Else

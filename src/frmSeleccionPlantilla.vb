@@ -82,5 +82,6 @@ Public Class frmSeleccionPlantilla
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
         End If
+        SP.Dispose()
     End Sub
 End Class

@@ -15,6 +15,24 @@ Public Class PruebasReglas
     End Sub
 
     <Test>
+    Public Sub EnvioPuntualElTecladoEnPantallaBorraYEscribeSinEnviar()
+        Dim texto As String = Nothing
+        Dialogos.Al(Of frmMensaje)(Sub(f)
+                                       f.txtMensaje.Text = "Hola"
+                                       Pulsar(f, "txt_GotFocus", f.txtMensaje, EventArgs.Empty)
+                                       f.txtMensaje.Select(4, 0)
+                                       For Each tecla As Button In {f.bt_ce, f.Button9, f.Button13, f.bt_8}
+                                           tecla.PerformClick()
+                                       Next
+                                       texto = f.txtMensaje.Text
+                                       f.Close()
+                                   End Sub)
+        Menu().btnEnvioPuntual.PerformClick()
+        Assert.AreEqual("Ho 8", texto)
+        Assert.IsEmpty(Dialogos.Avisos)
+    End Sub
+
+    <Test>
     Public Sub UnMensajeLargoSeEnviaEnteroYSeAnotaCortado()
         Dim texto As New String("x"c, 60)
         Enviar(Menu(), "600112233", texto)

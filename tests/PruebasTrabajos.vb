@@ -14,9 +14,11 @@ Public Class PruebasTrabajos
 
     <Test>
     Public Sub EnvioPuntualAbreElEnlaceYAnotaElCorreo()
-        Enviar(Menu(), "600 11-22 33", "Hola Ana, su cita")
-        Assert.AreEqual({"https://api.whatsapp.com/send?phone=0034600112233&text=Hola%20Ana,%20su%20cita"}, LinksRecibidos(1))
-        Assert.AreEqual("Hola Ana, su cita", Valor("SELECT mensaje FROM correos WHERE destinatario = '600 11-22 33'"))
+        Dim mensaje As String = "Hola Ana & Luis: 10% #2" & vbLf & "su cita"
+        Enviar(Menu(), "600 11-22 33", mensaje)
+        Assert.AreEqual({"https://api.whatsapp.com/send?phone=0034600112233&text=" & Uri.EscapeDataString(mensaje)}, LinksRecibidos(1))
+        Assert.AreEqual(mensaje, Valor("SELECT mensaje FROM correos WHERE destinatario = '600 11-22 33'"))
+        Assert.AreEqual(2020, Valor("SELECT estado FROM correos WHERE destinatario = '600 11-22 33'"))
         Assert.AreEqual(3, Valor("SELECT COUNT(*) FROM correos"))
     End Sub
 
@@ -41,16 +43,19 @@ Public Class PruebasTrabajos
 
     <Test>
     Public Sub CorreosEnviadosCuentaLosDelPeriodo()
+        Valor("INSERT INTO correos (destinatario, fecha, tipo) VALUES ('600112233', '2026-01-12', 'Enviado'), ('600112233', '2026-11-02', 'Enviado')")
         Dim principal As frmPrincipal = Menu()
         Enviar(principal, "600112233", "Hola")
         Dialogos.Al(Of frmFechas)(Sub(f)
-                                      f.mcDesde.SetDate(Date.Today.AddDays(-1))
+                                      f.mcDesde.SetDate(New Date(2026, 1, 1))
                                       f.cmdAceptar.PerformClick()
                                   End Sub)
         principal.btnCorreosEnviados.PerformClick()
         Dim estadisticas As frmEstadisticas = Application.OpenForms.OfType(Of frmEstadisticas)().Single()
-        Assert.AreEqual("2", estadisticas.lblEnviados.Text)
+        Assert.AreEqual("4", estadisticas.lblEnviados.Text)
         Assert.AreEqual("1", estadisticas.lblRechazados.Text)
+        Dim fechas As IEnumerable(Of String) = estadisticas.gridEstadisticas.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Fecha").Value))
+        Assert.That(fechas, Has.Member("20260112").And.Member("20261102"))
     End Sub
 
     ''' <summary>Opens a list from the menu and returns the clients' names it shows.</summary>
@@ -102,6 +107,10 @@ Public Class PruebasTrabajos
         Pulsar(citas, "gridCitas_CellClick", citas.gridCitas, New DataGridViewCellEventArgs(citas.gridCitas.Columns("enviarahora").Index, 0))
         Assert.AreEqual({"Ana", "Luis"}, citas.gridCitas.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("cliente").Value)).ToArray())
         citas.cmd_Salir.PerformClick()
+        principal.cmdCitas.PerformClick()
+        Application.OpenForms.OfType(Of frmCitas)().Single().Close()
+        principal.cmdCitas.PerformClick()
+        Assert.IsTrue(Application.OpenForms.OfType(Of frmCitas)().Single().Visible)
         Assert.AreEqual("600112233", telefono)
         StringAssert.StartsWith("Ana, ", mensaje)
         StringAssert.Contains(" 10:30", mensaje)

@@ -32,7 +32,7 @@ INSERT INTO clientes VALUES (4, 'Pedro', 'Alonso Vega', '622334455',
     '1990-06-01 00:00:00', NULL, 0, date('now', 'localtime', '+45 days') || ' 00:00:00');
 
 CREATE VIEW lista_telefonos AS SELECT codcliente AS codigo, nombre, apellidos, telefono1 AS telefono,
-    codcliente AS codigocliente, ultimavisita AS UltimaVisita, '' AS mensaje, '' AS estado, 'enviar' AS enviar,
+    codcliente AS codigocliente, ultimavisita AS UltimaVisita, NULL AS mensaje, '' AS estado, 'enviar' AS enviar,
     fechanacimiento, deuda, caducidadbono FROM clientes;
 
 CREATE TABLE citastelefono (num_cita INTEGER PRIMARY KEY, rfecha DATETIME, hora DATETIME, cliente TEXT,
@@ -48,11 +48,11 @@ UPDATE citastelefono SET enviarahora = X'89504E470D0A1A0A0000000D494844520000000
 
 -- Sent messages, one row per send; fecha is written in the program's short date format.
 CREATE TABLE correos (idcorreo INTEGER, remitente TEXT, destinatario TEXT, asunto TEXT, mensaje TEXT,
-    fecha TEXT, hora TEXT, codigo INTEGER, cliente INTEGER, tipo TEXT, estado INTEGER);
+    fecha TEXT, hora TEXT, estado INTEGER, cliente INTEGER, tipo TEXT, codigo INTEGER);
 INSERT INTO correos VALUES (1, 'Centro Uno', '611223344', 'Envio mensaje', 'Le recordamos su cita',
-    date('now', 'localtime', '-1 day'), '10:00', 202, 2, 'Enviado', 2);
+    date('now', 'localtime', '-1 day'), '10:00', 2020, 2, 'Enviado', 2);
 INSERT INTO correos VALUES (1, 'Centro Uno', '622334455', 'Envio mensaje', 'Le recordamos su cita',
-    date('now', 'localtime', '-1 day'), '10:05', 202, 4, 'Rechazado', 2);
+    date('now', 'localtime', '-1 day'), '10:05', 2020, 4, 'Rechazado', 2);
 
 -- The sent-messages statistics read the table named after this file.
 CREATE VIEW Centro01 AS SELECT destinatario AS uc_destinatario, asunto AS uc_asunto, mensaje AS uc_mensaje,
