@@ -1,7 +1,7 @@
 ' Lists in a grid the messages dated between FechaDesde and FechaHasta, and counts the rejected
 ' rows against all the others. A constructor prepares the connection, colouring, sizing and
 ' language. On Load, PantallaInicial writes the date labels, then CargarGrid fills the grid from
-' the table named by obtenerNombreBD, and CalcularEstadi counts and tints the rows already in the
+' the table named by obtenerNombreBD, and CalcularEstadisticas counts and tints the rows already in the
 ' grid.
 Imports Utilidades
 Imports System.IO
@@ -116,7 +116,7 @@ Public Class frmEstadisticas
         Return UCase(BD)
     End Function
 
-    Private Sub frmEstady_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmEstadisticas_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Wraps the same conexion both constructors keep, so every query below goes through it.
         Me.ConBD = New ConexionBD(conexion)
         PantallaInicial()
@@ -127,7 +127,7 @@ Public Class frmEstadisticas
         lblHasta.Text = FechaHasta.ToShortDateString
 
         Me.CargarGrid()
-        Me.CalcularEstadi()
+        Me.CalcularEstadisticas()
     End Sub
 
     Private Sub bt_salir_Click(sender As Object, e As EventArgs) Handles bt_salir.Click
@@ -146,7 +146,7 @@ Public Class frmEstadisticas
         Me.gridEstadisticas.DataSource = Me.ConBD.ConsultaBD_DataTable(consultaSQL)
     End Sub
 
-    Private Sub CalcularEstadi()
+    Private Sub CalcularEstadisticas()
         Dim enviados As Integer = 0
         Dim rechazados As Integer = 0
 

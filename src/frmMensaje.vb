@@ -111,7 +111,7 @@ Public Class frmMensaje
     ''' Rebuilds the query helper over _cn so both constructors end with the same _conexion before
     ''' any query runs.
     ''' </summary>
-    Private Sub frmMensajeWhatsapp_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmMensaje_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' carga la de datos
         _conexion = New Utilidades.ConexionBD(_cn)

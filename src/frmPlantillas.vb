@@ -185,7 +185,7 @@ Public Class frmPlantillas
 #End Region
 
 #Region "Carga inicial"
-    Private Sub frmMantenimiento_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmPlantillas_Load(sender As Object, e As EventArgs) Handles Me.Load
         '
         ' Se crea una nueva conexión
         '

@@ -44,7 +44,7 @@ Public Class frmSeleccionPlantilla
         CodigoColorBorde = cmd_Salir.FlatAppearance.BorderColor
     End Sub
 
-    Private Sub frmPrincipal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmSeleccionPlantilla_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CargarPlantillas(conexion, gridPlantillas)
     End Sub
 
