@@ -41,18 +41,18 @@ Public Class frmAltaServicio
 
         ' Llamada necesaria para el diseñador.
         InitializeComponent()
-        Dim a As String = ""
-        Dim b As String = ""
-        ' Must run before Redimensionar and Colorear are built, because a and b are filled by
-        ' reference and passed to both; they stay empty if the settings table has no row.
-        AbrirConfig(a, b)
+        Dim disco As String = ""
+        Dim proc As String = ""
+        ' Must run before Redimensionar and Colorear are built, because disco and proc are
+        ' filled by reference and passed to both; they stay empty if the settings table has no row.
+        AbrirConfig(disco, proc)
         _conBD = ConexionBD.AbrirConexion()
         _conexion = _conBD._conexion
 
         ' Creamos variable para el tamaño de la pantalla
-        Tamaño = New Redimensionar(_conexion, a, b)
+        Tamaño = New Redimensionar(_conexion, disco, proc)
 
-        _color = New Colorear(_conexion, a, b, System.Reflection.Assembly.GetExecutingAssembly().
+        _color = New Colorear(_conexion, disco, proc, System.Reflection.Assembly.GetExecutingAssembly().
                               GetName().Name + "." + Me.GetType().ToString())
         'Color    
         _color.ColorearFormulario(Me)
@@ -87,14 +87,14 @@ Public Class frmAltaServicio
 
         'Asignación del Idioma. Primero se usa el que se está utilizando en la llamada del formulario. 
         'Después buscamos si ha cambiado el idioma de la aplicación
-        CambiacionIdioma(_idioma)
+        CambiarIdioma(_idioma)
 
         NombreBaseDatos = obtenerNombreBD()
 
 
     End Sub
 
-    Private Sub CambiacionIdioma(ByVal idioma_user As String)
+    Private Sub CambiarIdioma(ByVal idioma_user As String)
         Dim conBD As New ConexionBD(_conexion)
 
         ' TraducirFormulario receives only the connection and the form, not this language code.
@@ -114,17 +114,17 @@ Public Class frmAltaServicio
         ' The settings are read from an Access file beside the executable through a separate
         ' connection, which is closed after the first row is read.
         Dim rutaBD As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Application.StartupPath & "\Sitio2.dat;"
-        Dim _conBD As OleDbConnection
-        _conBD = New OleDb.OleDbConnection(rutaBD)
-        _conBD.Open()
+        Dim conexionConfig As OleDbConnection
+        conexionConfig = New OleDb.OleDbConnection(rutaBD)
+        conexionConfig.Open()
         Dim conBD As ConexionBD
-        conBD = New ConexionBD(_conBD)
+        conBD = New ConexionBD(conexionConfig)
         Dim Reader As DataTableReader = conBD.ConsultaBD_DataTableReader("SELECT * FROM DiscoPrincipal")
         If Reader.Read Then
             nomFich = Reader("Disco")
             proc = Reader("Procedimiento")
         End If
-        _conBD.Close()
+        conexionConfig.Close()
 
     End Sub
 

@@ -16,7 +16,7 @@ Public Class frmCitas
     ''' Set by Instance and reset to Nothing by the exit button, after which, or once the form is
     ''' closed, Instance builds a new form.
     ''' </summary>
-    Private Shared mInstanceFormA As frmCitas
+    Private Shared mInstancia As frmCitas
     ''' <summary>
     ''' Format pattern that CargarGrid applies to dtFecha.Value when it builds its WHERE clause.
     ''' </summary>
@@ -53,7 +53,7 @@ Public Class frmCitas
     ''' Reset to -1 on every grid click and set to the num_cita of the row whose send-now image was
     ''' clicked.
     ''' </summary>
-    Dim cInicializado As Long = -1
+    Dim numCitaElegida As Long = -1
 
     ''' <summary>
     ''' Filled by CargarValoresEnvio only when its reader returns a row; cNumPedido is prefixed to
@@ -101,13 +101,13 @@ Public Class frmCitas
     ''' </summary>
     Public Shared ReadOnly Property Instance(ByVal conexion As OleDbConnection, ByVal disco As String, ByVal proc As String, ByVal _tam As Utilidades.Redimensionar, ByVal _idioma As String) As frmCitas
         Get
-            If mInstanceFormA Is Nothing OrElse mInstanceFormA.IsDisposed Then
-                mInstanceFormA = New frmCitas(conexion, disco, proc, _tam, _idioma)
+            If mInstancia Is Nothing OrElse mInstancia.IsDisposed Then
+                mInstancia = New frmCitas(conexion, disco, proc, _tam, _idioma)
             Else
-                mInstanceFormA.Activate()
+                mInstancia.Activate()
             End If
 
-            Return mInstanceFormA
+            Return mInstancia
         End Get
     End Property
 
@@ -302,8 +302,8 @@ Public Class frmCitas
         gridCitas.DataSource = datasetConsulta.Tables("consultacitas")
         For Each dr As DataGridViewRow In gridCitas.Rows
             ' A DBNull motivo has ToString equal to an empty string, so it is replaced by the
-            ' customer names from telefonoPersona.
-            If dr.Cells("motivo").Value.ToString.Length = 0 Then dr.Cells("motivo").Value = telefonoPersona(dr.Cells("num_cita").Value)
+            ' customer names from clientesCita.
+            If dr.Cells("motivo").Value.ToString.Length = 0 Then dr.Cells("motivo").Value = clientesCita(dr.Cells("num_cita").Value)
             If dr.Cells("enviado").Value = True Then dr.Cells("enviar").Value = "Ya Enviado"
         Next
         ' ContarFilas must run after binding, because it marks rows that have no phone.
@@ -347,7 +347,7 @@ Public Class frmCitas
     ''' Gathers the names of the customers joined to the given appointment into one comma-joined
     ''' string; it returns an empty string when there are none.
     ''' </summary>
-    Private Function telefonoPersona(ByVal codcita As Long)
+    Private Function clientesCita(ByVal codcita As Long)
 
         Dim drTroceo As DataTableReader = conBD.ConsultaBD_DataTableReader("SELECT cliente FROM clientes INNER JOIN citastelefono ON clientes.codCliente=citastelefono.codCliente WHERE citastelefono.num_cita=" & codcita)
         Dim motivo As String = ""
@@ -370,7 +370,7 @@ Public Class frmCitas
     ''' Clearing the shared instance makes the next Instance call build a fresh form.
     ''' </summary>
     Private Sub ButtonSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Salir.Click
-        mInstanceFormA = Nothing
+        mInstancia = Nothing
         Me.Close()
     End Sub
 
@@ -383,7 +383,7 @@ Public Class frmCitas
     ''' </summary>
     Private Sub gridCitas_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridCitas.CellClick
         ' Comprobaciones generales--------------------------------------
-        cInicializado = -1
+        numCitaElegida = -1
         If e.RowIndex > -1 Then
             Select Case e.ColumnIndex
                 Case gridCitas.Columns("enviar").Index
@@ -395,7 +395,7 @@ Public Class frmCitas
                     Dim cliente As String = rw.Cells("motivo").Value
 
                     Dim msj As String = crearMensaje(rw.Cells("cliente").Value, rw.Cells("fecha").Value, rw.Cells("hora").Value, cliente)
-                    cInicializado = gridCitas.Rows(e.RowIndex).Cells("num_cita").Value
+                    numCitaElegida = gridCitas.Rows(e.RowIndex).Cells("num_cita").Value
 
 
                     EnviarMensaje(rw.Cells("codCliente").Value, msj)

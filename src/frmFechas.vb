@@ -11,7 +11,7 @@ Public Class frmFechas
     Private clase_color As Utilidades.Colorear
     Private VariablesIniciales As New Utilidades.VariablesIniciales
     Dim Idioma As String
-    Private SC As Utilidades.Idiomas
+    Private traductor As Utilidades.Idiomas
     Dim baseDatos As String
     Private ancho, alto As Double
     Private MiConexion_Aux As Utilidades.ConexionBD
@@ -55,19 +55,19 @@ Public Class frmFechas
         clase_color.ColorearFormulario(Me)
         tam.ObtenerDimensiones(ancho, alto)
         tam.CambiarTamaño(Me, Me.Width, Me.Height, ancho, alto, False)
-        Idiomas(_idioma)
+        TraducirFormulario(_idioma)
         baseDatos = obtenerNombreBD()
     End Sub
 
-    Private Sub Idiomas(ByVal Idioma As String)
+    Private Sub TraducirFormulario(ByVal Idioma As String)
 
         Dim clase As Utilidades.ConexionBD
         clase = New Utilidades.ConexionBD(MiConexion)
         ' Any language other than "CAST" triggers translation of the form's texts through the
         ' connection.
         If Idioma <> "CAST" Then
-            SC = New Utilidades.Idiomas
-            SC.TraducirFormulario(MiConexion, Me)
+            traductor = New Utilidades.Idiomas
+            traductor.TraducirFormulario(MiConexion, Me)
         End If
 
     End Sub

@@ -16,8 +16,8 @@ Public Class frmListaClientesPromos
     ''' Baseline form size the resize handlers scale from; it is refreshed after every rescale so
     ''' the next resize starts from the real current size.
     ''' </summary>
-    Private AlterWidthForm As Double
-    Private AlterHeightForm As Double
+    Private anchoInicial As Double
+    Private altoInicial As Double
 
     ''' <summary>
     ''' Source data; its "tb" table is what the grid binds to, replaced wholesale when the birthday
@@ -105,13 +105,13 @@ Public Class frmListaClientesPromos
         ' matches the grid.
         Me.frLeyendaColor.BackColor = Color.LightPink
 
-        _Tamaño.ObtenerDimensiones(AlterWidthForm, AlterHeightForm)
+        _Tamaño.ObtenerDimensiones(anchoInicial, altoInicial)
         ' Scales the form from its designed size to the dimensions supplied by _Tamaño.
-        _Tamaño.CambiarTamaño(Me, Me.Width, Me.Height, AlterWidthForm, AlterHeightForm)
+        _Tamaño.CambiarTamaño(Me, Me.Width, Me.Height, anchoInicial, altoInicial)
 
         ' After scaling, the real size becomes the baseline for the resize handlers.
-        AlterWidthForm = Me.Width
-        AlterHeightForm = Me.Height
+        anchoInicial = Me.Width
+        altoInicial = Me.Height
         TraducirFormulario()
 
         ctt.Apuntar_no_Cursor = _Color.Obtenercolorletra
@@ -135,8 +135,8 @@ Public Class frmListaClientesPromos
 #Region "Redimensión"
     Private Sub frmListaClientes_ResizeBegin(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeBegin
         ' Captures the size before the user drags, because ResizeEnd needs the starting size.
-        AlterWidthForm = Me.Width
-        AlterHeightForm = Me.Height
+        anchoInicial = Me.Width
+        altoInicial = Me.Height
     End Sub
 
     Private Sub frmListaClientes_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeEnd
@@ -146,12 +146,12 @@ Public Class frmListaClientesPromos
         altura_Actual = Me.Height
         ' The form is put back to the old size first, so that CambiarTamaño can scale from the old
         ' size to the dragged size in one pass.
-        Me.Width = AlterWidthForm
-        Me.Height = AlterHeightForm
-        _Tamaño.CambiarTamaño(Me, AlterWidthForm, AlterHeightForm, width_actual, altura_Actual, True)
+        Me.Width = anchoInicial
+        Me.Height = altoInicial
+        _Tamaño.CambiarTamaño(Me, anchoInicial, altoInicial, width_actual, altura_Actual, True)
 
-        AlterWidthForm = Me.Width
-        AlterHeightForm = Me.Height
+        anchoInicial = Me.Width
+        altoInicial = Me.Height
     End Sub
 
     Private Sub frmListaClientes_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
@@ -162,11 +162,11 @@ Public Class frmListaClientesPromos
         If Me.WindowState = FormWindowState.Maximized Then
             width_actual = Me.Width
             altura_Actual = Me.Height
-            Me.Width = AlterWidthForm
-            Me.Height = AlterHeightForm
-            _Tamaño.CambiarTamaño(Me, AlterWidthForm, AlterHeightForm, width_actual, altura_Actual, True)
-            AlterWidthForm = Me.Width
-            AlterHeightForm = Me.Height
+            Me.Width = anchoInicial
+            Me.Height = altoInicial
+            _Tamaño.CambiarTamaño(Me, anchoInicial, altoInicial, width_actual, altura_Actual, True)
+            anchoInicial = Me.Width
+            altoInicial = Me.Height
         End If
     End Sub
 
@@ -196,7 +196,7 @@ Public Class frmListaClientesPromos
     Private Sub frmListaClientes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Settings are read before binding so that msjMasculino is loaded before the grid can be
         ' used.
-        InicializarFechas()
+        CargarIdiomaYMensajes()
         PonerNombresEnGrid()
     End Sub
     Private Sub PonerNombresEnGrid()
@@ -205,7 +205,7 @@ Public Class frmListaClientesPromos
         Me.gridClientes.DataSource = _ds.Tables("tb")
 
         'Señalar las celdas que no tengan teléfono válido y contabilizar los válidos
-        BorrarFilasSinTelefonoValido()
+        SeñalarFilasSinTelefonoValido()
 
         'Contar los mensajes que se van a enviar
         ContabilizarMensajes()
@@ -238,7 +238,7 @@ Public Class frmListaClientesPromos
     Dim IdiomaDefecto As Integer
     Dim msjMasculino As String = ""
     Dim msjFemenino As String = ""
-    Private Sub InicializarFechas()
+    Private Sub CargarIdiomaYMensajes()
         Dim DtTablaReader As DataTableReader
         ' Only the first row of the table is read; if there is none, the fields keep 0 and empty
         ' text.
@@ -256,19 +256,19 @@ Public Class frmListaClientesPromos
                                 DtTablaReader.Item("mensajeFemenino"))
         End If
     End Sub
-    Private Sub BorrarFilasSinTelefonoValido()
+    Private Sub SeñalarFilasSinTelefonoValido()
         Dim contador As Integer = 0
-        Dim resultadovalida As Boolean
+        Dim sinTelefono As Boolean
         For Each fila As DataGridViewRow In gridClientes.Rows
-            resultadovalida = False
+            sinTelefono = False
 
             ' True here means the phone is missing: a DBNull or zero-length value.
             If IsDBNull(fila.Cells("telefono").Value) Or fila.Cells("telefono").Value.ToString.Length = 0 Then
-                resultadovalida = True
+                sinTelefono = True
             Else
             End If
 
-            If resultadovalida Then
+            If sinTelefono Then
                 'Se señala la celda para modificar el texto    
                 fila.Cells("enviar").Value = "No tiene tlf."
                 fila.Cells("telefono").Style.BackColor = Color.LightPink

@@ -40,8 +40,8 @@ Public Class frmMensaje
     Public CodCliente As Integer = -1
     Public Mensaje As String = ""
 
-    ' posicion y modo del formulario anterior
-    Private StartTop, StartLeft As Double
+    ' dimensiones a las que se ajusta el formulario
+    Private Alto, Ancho As Double
 
     Private _servidor As String = ""
     Private _basedatos As String = ""
@@ -93,8 +93,8 @@ Public Class frmMensaje
         _color = New Utilidades.Colorear(_cn, _servidor, _basedatos, Reflection.Assembly.GetExecutingAssembly().GetName().Name + ".exe" + Me.GetType().ToString)
         _color.ColorearFormulario(Me)
 
-        Me._tamaño.ObtenerDimensiones(StartLeft, StartTop)
-        Me._tamaño.CambiarTamaño(Me, Me.Width, Me.Height, StartLeft, StartTop, False)
+        Me._tamaño.ObtenerDimensiones(Ancho, Alto)
+        Me._tamaño.CambiarTamaño(Me, Me.Width, Me.Height, Ancho, Alto, False)
 
         ' carga de idiomas
         Me.CargarIdiomas(_idioma)

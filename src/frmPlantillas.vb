@@ -304,10 +304,10 @@ Public Class frmPlantillas
             Else
                 ''
                 'DECLARACIONES DEL LITERALES DE LAS CONSULTAS
-                Dim c_Clases_Directorio As String = Inicial.U_Plantillas & txtTexto.Text.Replace(Inicial.Comilla, Inicial.Comilla2).Replace(Inicial.Comilla4, Inicial.Comilla5) & Inicial.Comilla3
-                c_Clases_Directorio &= Inicial.Comma & Inicial.Nombre & Inicial.Fin_Linea & " = '" & txtNombre.Text.Replace(Inicial.Comilla4, Inicial.Comilla5) & Inicial.Comilla3
-                Dim w_Plantillas_Directorio As String = Inicial.W_NumeroUpdate & CStr(IdMensaje)
-                con.Update_BD_Local(Inicial.TPlantillas, c_Clases_Directorio, "", False, w_Plantillas_Directorio, False, "", "", "", -1)
+                Dim c_Plantillas As String = Inicial.U_Plantillas & txtTexto.Text.Replace(Inicial.Comilla, Inicial.Comilla2).Replace(Inicial.Comilla4, Inicial.Comilla5) & Inicial.Comilla3
+                c_Plantillas &= Inicial.Comma & Inicial.Nombre & Inicial.Fin_Linea & " = '" & txtNombre.Text.Replace(Inicial.Comilla4, Inicial.Comilla5) & Inicial.Comilla3
+                Dim w_Plantillas As String = Inicial.W_NumeroUpdate & CStr(IdMensaje)
+                con.Update_BD_Local(Inicial.TPlantillas, c_Plantillas, "", False, w_Plantillas, False, "", "", "", -1)
             End If
         End If
         '

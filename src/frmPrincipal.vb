@@ -59,7 +59,7 @@ Public Class frmPrincipal
     ''' <summary>
     ''' Format pattern applied to the two dates built into the voucher query.
     ''' </summary>
-    Dim _FormatoHora As String = "\#MM\/dd\/yyyy\#"
+    Dim _FormatoFecha As String = "\#MM\/dd\/yyyy\#"
 #End Region
 #Region "Constructores"
     ''' <summary>
@@ -404,9 +404,9 @@ Public Class frmPrincipal
     End Sub
     Private Sub cmdCadBonos_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdCadBonos.Click, lblCadBonos.Click
         Dim ds As New DataSet
-        ' Embeds now and now plus 30 days, both formatted with _FormatoHora; run on 1 March, the
+        ' Embeds now and now plus 30 days, both formatted with _FormatoFecha; run on 1 March, the
         ' window ends on 31 March.
-        Dim sql As String = "SELECT * FROM lista_telefonos WHERE caducidadbono BETWEEN " & Format(DateTime.Now, _FormatoHora) & " AND " & Format(DateTime.Now.AddDays(30), _FormatoHora) & " ORDER BY codigo"
+        Dim sql As String = "SELECT * FROM lista_telefonos WHERE caducidadbono BETWEEN " & Format(DateTime.Now, _FormatoFecha) & " AND " & Format(DateTime.Now.AddDays(30), _FormatoFecha) & " ORDER BY codigo"
         Dim da As New OleDbDataAdapter(sql, conexion)
         da.Fill(ds, "tb")
         Dim frm As New frmListaClientesPromos(conexion, _Disco, _Proc, _tam, Idioma_Traduccion, lblCadBonos.Text, ds, lblCadBonos.Text, False)
