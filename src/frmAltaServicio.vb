@@ -95,8 +95,6 @@ Public Class frmAltaServicio
     End Sub
 
     Private Sub CambiarIdioma(ByVal idioma_user As String)
-        Dim conBD As New ConexionBD(_conexion)
-
         ' TraducirFormulario receives only the connection and the form, not this language code.
         If idioma_user <> "ESP" Then 'Si está definido en la llamada lo usamos como idioma inicial
             TraductorIdioma = New Idiomas
@@ -129,10 +127,7 @@ Public Class frmAltaServicio
     End Sub
 
     Private Sub ConectarBD()
-        Dim dbMensajes As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source="
-        Dim strConexion As String = dbMensajes
-
-        _conexion = New OleDbConnection(strConexion)
+        _conexion = New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=")
 
         Try
             _conexion.Open()

@@ -375,7 +375,7 @@ Public Class frmCitas
     End Sub
 
     Private Sub cmdProveedor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If System.IO.File.Exists(Application.StartupPath + "\" + LCase(Replace(lblTitulo.Text, "Servicios", "")) + "") = True Then System.Diagnostics.Process.Start(Application.StartupPath + "\" + LCase(Replace(lblTitulo.Text, "Servicios", "")) + "")
+        If System.IO.File.Exists(Application.StartupPath + "\" + LCase(Replace(lblTitulo.Text, "Servicios", ""))) = True Then System.Diagnostics.Process.Start(Application.StartupPath + "\" + LCase(Replace(lblTitulo.Text, "Servicios", "")))
     End Sub
 
     ''' <summary>

@@ -80,7 +80,6 @@ Public Class frmEstadisticas
     End Sub
 
     Private Sub IdiomaPorDefecto(ByVal Idioma As String)
-        Dim conn As New ConexionBD(conexion)
         'INDICAMOS EL IDIOMA DEL FORMULARIO
         If Idioma <> "ESP" Then
             traductor = New Utilidades.Idiomas
@@ -110,8 +109,7 @@ Public Class frmEstadisticas
         ' Takes the data source file name up to its first dot, so C:\Datos\envio.mdb gives envio;
         ' for Access or ACE connection strings the Database property is used instead, and the
         ' upper-cased result is the table CargarGrid queries.
-        Dim aCadena As String() = Split(Path.GetFileName(Me.conexion.DataSource), ".")
-        BD = aCadena(0)
+        BD = Split(Path.GetFileName(Me.conexion.DataSource), ".")(0)
         If LCase(Me.conexion.ConnectionString).Contains("access") Or LCase(Me.conexion.ConnectionString).Contains("microsoft.ace.oledb") Then BD = Me.conexion.Database
         Return UCase(BD)
     End Function

@@ -61,8 +61,6 @@ Public Class frmFechas
 
     Private Sub TraducirFormulario(ByVal Idioma As String)
 
-        Dim clase As Utilidades.ConexionBD
-        clase = New Utilidades.ConexionBD(MiConexion)
         ' Any language other than "CAST" triggers translation of the form's texts through the
         ' connection.
         If Idioma <> "CAST" Then

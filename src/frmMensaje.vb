@@ -253,7 +253,7 @@ Public Class frmMensaje
         orden &= "'" & estado & "',"
         orden &= "'" & cliente & "',"
         orden &= "'" & TextoSQL(tipo) & "',"
-        orden &= "'" & 2 & "')"
+        orden &= "'2')"
 
         _conexion.Insert_BD_Local("correos", orden, "", False, "")
 
@@ -281,7 +281,7 @@ Public Class frmMensaje
         If reader.Read Then
             If Not IsDBNull(reader("idcorreo")) Then
                 ' codigo 
-                _id = IIf(IsDBNull(reader("idcorreo")), 1, Integer.Parse(reader("idcorreo").ToString) + 1)
+                _id = Integer.Parse(reader("idcorreo").ToString) + 1
             End If
         Else
             _id = 1
@@ -329,7 +329,7 @@ Public Class frmMensaje
     ''' handler.
     ''' </summary>
     Public Sub EnvioMensaje(prefijo As String, telefono As String, mensaje As String)
-        ' Llamada a wha WhatsApp (API) con numero de telefono y el mensaje a envair (9)
+        ' Llamada a WhatsApp (API) con numero de telefono y el mensaje a enviar
 
         Dim sNumeroTelefono As String = prefijo & telefono
         sNumeroTelefono = Regex.Replace(sNumeroTelefono, "[^\d]+", String.Empty)
@@ -387,7 +387,7 @@ Public Class frmMensaje
                     Case "txtTlf", "txtPrefijo"
                         ' In the prefix and phone boxes each key goes through textoNumerico before
                         ' it is typed.
-                        caracter = comprobar.textoNumerico(CChar(boton.Tag), txt, 0)
+                        caracter = comprobar.textoNumerico(caracter, txt, 0)
                 End Select
                 codigo = Asc(caracter)
             End If
@@ -481,7 +481,6 @@ Public Class frmMensaje
     ''' </summary>
     Private Sub CargarIdiomas(idioma As String)
         ' realiza la traduccion de la pantalla de Parametros
-        Dim conexion As New Utilidades.ConexionBD(_cn)
         If idioma <> Constantes.IDIOMADEFECTO Then
             ' carga los idiomas
             _idiomas = New Utilidades.Idiomas

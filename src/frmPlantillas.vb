@@ -117,12 +117,9 @@ Public Class frmPlantillas
     ' que tienen titulos en el formulario
     Private Sub TraducirFormulario(ByVal _idioma As String)
         '
-        Dim con_idioma As ConexionBD
-        '
         ' Si el idioma es distinto de castellano, se realiza el proceso de traducción
         ' si no, el literal por defecto es en castellano
         '
-        con_idioma = New ConexionBD(_conexion)
         If Not _idioma = Inicial.Castellano Then
             trad = New Idiomas
             trad.TraducirFormulario(_conexion, Me)

@@ -128,7 +128,6 @@ Public Class frmPrincipal
     ''' name, so the field is not updated here.
     ''' </summary>
     Private Sub CargarTraducciones(ByVal Idioma_Traduccion As String)
-        Dim TB As New Utilidades.ConexionBD(conexion)
         If Idioma_Traduccion <> "no" Then
             Idiomas = New Idiomas
             Idiomas.TraducirFormulario(conexion, Me)
@@ -426,7 +425,6 @@ Public Class frmPrincipal
         If System.IO.File.Exists(ruta) Then
             Dim nombreProceso As String = "AsistenteIA"
             Dim procesos() As Process = Process.GetProcessesByName(nombreProceso)
-            Dim argumentos As String
             Dim proceso As Process
             For Each p As Process In procesos
                 Try
@@ -436,10 +434,9 @@ Public Class frmPrincipal
                 End Try
             Next
             System.Threading.Thread.Sleep(1000)
-            argumentos = ""
             proceso = New Process
             proceso.StartInfo.FileName = ruta
-            proceso.StartInfo.Arguments = argumentos
+            proceso.StartInfo.Arguments = ""
             proceso.Start()
         End If
     End Sub
