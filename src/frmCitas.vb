@@ -349,11 +349,11 @@ Public Class frmCitas
     ''' </summary>
     Private Function clientesCita(ByVal codcita As Long)
 
-        Dim drTroceo As DataTableReader = conBD.ConsultaBD_DataTableReader("SELECT cliente FROM clientes INNER JOIN citastelefono ON clientes.codCliente=citastelefono.codCliente WHERE citastelefono.num_cita=" & codcita)
+        Dim drClientes As DataTableReader = conBD.ConsultaBD_DataTableReader("SELECT cliente FROM clientes INNER JOIN citastelefono ON clientes.codCliente=citastelefono.codCliente WHERE citastelefono.num_cita=" & codcita)
         Dim motivo As String = ""
 
-        While drTroceo.Read
-            motivo = motivo & drTroceo("cliente") & ","
+        While drClientes.Read
+            motivo = motivo & drClientes("cliente") & ","
         End While
 
         If motivo.Length > 0 Then motivo = Mid(motivo, 1, motivo.Length - 1)
@@ -392,9 +392,9 @@ Public Class frmCitas
                     Dim rw As DataGridViewRow = gridCitas.Rows(e.RowIndex)
 
                     ' Holds the motivo cell, which CargarGrid may have filled with customer names.
-                    Dim cliente As String = rw.Cells("motivo").Value
+                    Dim motivo As String = rw.Cells("motivo").Value
 
-                    Dim msj As String = crearMensaje(rw.Cells("cliente").Value, rw.Cells("fecha").Value, rw.Cells("hora").Value, cliente)
+                    Dim msj As String = crearMensaje(rw.Cells("cliente").Value, rw.Cells("fecha").Value, rw.Cells("hora").Value, motivo)
                     numCitaElegida = gridCitas.Rows(e.RowIndex).Cells("num_cita").Value
 
 

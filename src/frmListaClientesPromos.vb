@@ -27,7 +27,7 @@ Public Class frmListaClientesPromos
     Private _cDescAyuda As String
     Private _Tamaño As Redimensionar
     Private _Color As Colorear
-    Private mVar As New Utilidades.VariablesIniciales
+    Private Inicial As New Utilidades.VariablesIniciales
     Private _idio As String
     Private _idiomas As Idiomas
 
@@ -438,8 +438,8 @@ Public Class frmListaClientesPromos
     Private Sub cmd_Ayuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Ayuda.Click
         ' The help file path is the startup folder plus DirAyuda, the lower-cased help name
         ' with PuntoPDF removed, and txtAyuda; it opens only if that file exists.
-        If System.IO.File.Exists(Application.StartupPath & mVar.DirAyuda & LCase(Replace(_cDescAyuda, mVar.PuntoPDF, "")) & mVar.txtAyuda) = True Then
-            Process.Start(Application.StartupPath & mVar.DirAyuda & LCase(Replace(_cDescAyuda, mVar.PuntoPDF, "")) & mVar.txtAyuda)
+        If System.IO.File.Exists(Application.StartupPath & Inicial.DirAyuda & LCase(Replace(_cDescAyuda, Inicial.PuntoPDF, "")) & Inicial.txtAyuda) = True Then
+            Process.Start(Application.StartupPath & Inicial.DirAyuda & LCase(Replace(_cDescAyuda, Inicial.PuntoPDF, "")) & Inicial.txtAyuda)
         End If
     End Sub
 

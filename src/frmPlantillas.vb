@@ -9,7 +9,7 @@ Public Class frmPlantillas
     ' Declaración de la clase que redimensiona los objetos del Formulario
     Private Tam As Redimensionar
     ' Declaracion de la clase que establece los colores del formulario
-    Private Color As Colorear
+    Private _color As Colorear
     ' Declaracion de la clase de recogida de Constantes de la Aplicación
     Private Inicial As New VariablesIniciales
     ' Declaracion de la clase de Traducciones
@@ -70,8 +70,8 @@ Public Class frmPlantillas
         Tam = New Redimensionar(_conexion, Disco, proceso)
         '
         ' hay que cambiar de color el formulario
-        Color = New Colorear(_conexion, Disco, proceso, Reflection.Assembly.GetExecutingAssembly.GetName.Name + "\" + Me.GetType.ToString)
-        Color.ColorearFormulario(Me)
+        _color = New Colorear(_conexion, Disco, proceso, Reflection.Assembly.GetExecutingAssembly.GetName.Name + "\" + Me.GetType.ToString)
+        _color.ColorearFormulario(Me)
         Me.Top = 0
         Me.Left = 0
         ' Doy valor a la variable idioma y en caso de no ser castellano debo obtener el literal traducido en otro idioma
@@ -94,8 +94,8 @@ Public Class frmPlantillas
         Tam = _tam
         '
         ' hay que cambiar de color el formulario
-        Color = New Colorear(_conexion, disco, proc, Reflection.Assembly.GetExecutingAssembly.GetName.Name + "\" + Me.GetType.ToString)
-        Color.ColorearFormulario(Me)
+        _color = New Colorear(_conexion, disco, proc, Reflection.Assembly.GetExecutingAssembly.GetName.Name + "\" + Me.GetType.ToString)
+        _color.ColorearFormulario(Me)
         '
         ' Modificacion de tamaño de los objetos del formulario con respecto al formulario
         Tam.ObtenerDimensiones(ancho, alto)
@@ -358,11 +358,11 @@ Public Class frmPlantillas
     ' Activación de ENTER para el ingeso de datos
     '
     Private Sub txtNombre_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtNombre.GotFocus, txtTexto.GotFocus
-        sender.BackColor = Color.ObtenerColor_Foco
+        sender.BackColor = _color.ObtenerColor_Foco
         sender.SelectAll()
     End Sub
     Private Sub txtNombre_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtNombre.LostFocus, txtTexto.LostFocus
-        sender.BackColor = Color.ObtenercolorTextBox
+        sender.BackColor = _color.ObtenercolorTextBox
     End Sub
 
     '
